@@ -1,0 +1,81 @@
+Imports System.IO
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the program the way a user does (Main, which shows ParentForm) on its own UI thread, in
+''' a scratch folder holding a fresh Pokemon.mdb, and runs each test's steps on that thread.
+''' Message boxes are closed as soon as they show, and their texts are kept in Shown.
+''' </summary>
+Public Module Program
+    Public ReadOnly Shown As New List(Of String)
+    Private _started As Boolean
+    Private ReadOnly _ready As New ManualResetEvent(False)
+
+    Public Sub Run(ByVal steps As Action)
+        SyncLock Shown
+            If Not _started Then Start()
+        End SyncLock
+        mainForm.Invoke(steps)
+    End Sub
+
+    ''' <summary>Runs the steps and returns the texts of the message boxes they showed.</summary>
+    Public Function Messages(ByVal steps As Action) As List(Of String)
+        Run(Sub() Shown.Clear())
+        Run(steps)
+        Return New List(Of String)(Shown)
+    End Function
+
+    Public Function OpenChild(Of T As Form)(ByVal menu As MenuItem) As T
+        menu.PerformClick()
+        Return CType(mainForm.MdiChildren.Last(Function(f) TypeOf f Is T), T)
+    End Function
+
+    Private Sub Start()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "pokemon30-tests-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(dir)
+        Dim bin As String = AppDomain.CurrentDomain.BaseDirectory
+        File.Copy(Path.Combine(bin, "Pokemon.mdb"), Path.Combine(dir, "Pokemon.mdb"))
+        If Directory.Exists(Path.Combine(bin, "Pics")) Then CopyFolder(Path.Combine(bin, "Pics"), Path.Combine(dir, "Pics"))
+        ' A fresh Check.txt keeps the start from asking the web for a newer version.
+        File.Create(Path.Combine(dir, "Check.txt")).Close()
+        Environment.CurrentDirectory = dir
+        Dim ui As New Thread(AddressOf UiThread)
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.IsBackground = True
+        ui.Start()
+        _ready.WaitOne()
+        _started = True
+    End Sub
+
+    Private Sub UiThread()
+        Dim closer As New System.Windows.Forms.Timer
+        closer.Interval = 50
+        AddHandler closer.Tick, AddressOf CloseMessageBoxes
+        closer.Start()
+        Main.Main()
+    End Sub
+
+    Private Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
+        If mainForm IsNot Nothing AndAlso mainForm.IsHandleCreated Then _ready.Set()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If f.GetType.Name = "MessageBoxForm" Then
+                Dim text = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Shown.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+                f.DialogResult = DialogResult.OK
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    Private Sub CopyFolder(ByVal source As String, ByVal target As String)
+        Directory.CreateDirectory(target)
+        For Each f As String In Directory.GetFiles(source)
+            File.Copy(f, Path.Combine(target, Path.GetFileName(f)))
+        Next
+        For Each d As String In Directory.GetDirectories(source)
+            CopyFolder(d, Path.Combine(target, Path.GetFileName(d)))
+        Next
+    End Sub
+End Module
