@@ -1,0 +1,114 @@
+Public Class CalculatorFormsTests
+    <Fact>
+    Public Sub HiddenPowerFromTheMenuGivesTypeAndPower()
+        Run(Sub()
+                Session("HiddenPower") = Nothing
+                Dim f = OpenChild(Of Calculate_Hidden_Power)(mainForm.miCalculate_HiddenPower)
+                Assert.Equal("", f.numHP.Text)
+                For Each t As TextBox In {f.numHP, f.numAtt, f.numDef, f.numSpA, f.numSpD, f.numSpeed}
+                    t.Text = "31"
+                Next
+                f.cmdCalculate.PerformClick()
+                Assert.Equal("Type: Dark", f.lblType.Text)
+                Assert.Equal("Power: 70", f.lblPower.Text)
+                ' HP 30 clears the lowest type bit but keeps the second bit, so the power stays.
+                f.numHP.Text = "30"
+                f.cmdCalculate.PerformClick()
+                Assert.Equal("Type: Dragon", f.lblType.Text)
+                Assert.Equal("Power: 70", f.lblPower.Text)
+                f.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HiddenPowerFromStatsStartsWithItsIVs()
+        Run(Sub()
+                Dim s = OpenChild(Of Calculate_Stats)(mainForm.miCalculate_Stats)
+                s.numLevel.Text = "50"
+                s.numHP.Text = "30" : s.numAtt.Text = "2" : s.numDef.Text = "31"
+                s.numSpA.Text = "0" : s.numSpD.Text = "17" : s.numSpeed.Text = "9"
+                s.cmdCalculate.PerformClick()
+                s.cmdHiddenPower.PerformClick()
+                Dim f = CType(mainForm.MdiChildren.Last(Function(c) TypeOf c Is Calculate_Hidden_Power), Calculate_Hidden_Power)
+                Assert.Equal({"30", "2", "31", "0", "17", "9"}, {f.numHP.Text, f.numAtt.Text, f.numDef.Text, f.numSpA.Text, f.numSpD.Text, f.numSpeed.Text})
+                f.Close()
+                s.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HiddenPowerTakesTheLowEndOfAnIVRangeAndSkipsInvalid()
+        Run(Sub()
+                ' The table as Calculate_IV leaves it.
+                Dim t As New DataTable
+                For Each c As String In {"HP", "Att", "Def", "SpA", "SpD", "Speed", "Avg"}
+                    t.Columns.Add(c)
+                Next
+                t.Rows.Add("20 ~ 22", "Invalid", "31", "31", "31", "31", "Invalid")
+                Session("HiddenPower") = t
+                Dim f = OpenChild(Of Calculate_Hidden_Power)(mainForm.miCalculate_HiddenPower)
+                Assert.Equal("20", f.numHP.Text)
+                Assert.Equal("", f.numAtt.Text)
+                Assert.Equal("31", f.numSpeed.Text)
+                f.Close()
+                Session("HiddenPower") = Nothing
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HiddenPowerRefusesAnEmptyBox()
+        Dim f As Calculate_Hidden_Power = Nothing
+        Run(Sub()
+                Session("HiddenPower") = Nothing
+                f = OpenChild(Of Calculate_Hidden_Power)(mainForm.miCalculate_HiddenPower)
+                f.numHP.Text = "31"
+            End Sub)
+        Assert.Equal({"Please provide ALL IVs!"}, Messages(Sub() f.cmdCalculate.PerformClick()))
+        Run(Sub()
+                Assert.Equal("", f.lblType.Text)
+                f.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SecretBaseAndUnionRoomClassesFollowIDAndGender()
+        Run(Sub()
+                Dim f = OpenChild(Of Calculate_SB_URA)(mainForm.miCalculate_SB_URA)
+                ' 12345: low byte 57 Mod 5 = 2, and 12345 Mod 8 = 1.
+                f.numID.Text = "12345"
+                f.cmdCalculate.PerformClick()
+                Assert.Equal("Secret Base: Rich Boy", f.lblSB.Text)
+                Assert.Equal("Union Room: Black Belt", f.lblURA.Text)
+                f.rbGirl.Checked = True
+                f.cmdCalculate.PerformClick()
+                Assert.Equal("Secret Base: Lady", f.lblSB.Text)
+                Assert.Equal("Union Room: Channeler / Hex Maniac", f.lblURA.Text)
+                ' 65535: low byte 255 Mod 5 = 0, and 65535 Mod 8 = 7.
+                f.numID.Text = "65535"
+                f.cmdCalculate.PerformClick()
+                Assert.Equal("Secret Base: Lass", f.lblSB.Text)
+                Assert.Equal("Union Room: Beauty", f.lblURA.Text)
+                f.rbBoy.Checked = True
+                f.cmdCalculate.PerformClick()
+                Assert.Equal("Secret Base: Youngster", f.lblSB.Text)
+                Assert.Equal("Union Room: Juggler / Guitarist", f.lblURA.Text)
+                f.Close()
+            End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("")>
+    <InlineData("65536")>
+    Public Sub SecretBaseAndUnionRoomRefuseABadID(ByVal id As String)
+        Dim f As Calculate_SB_URA = Nothing
+        Run(Sub()
+                f = OpenChild(Of Calculate_SB_URA)(mainForm.miCalculate_SB_URA)
+                f.numID.Text = id
+            End Sub)
+        Assert.Equal({"Invalid trainer ID specified!"}, Messages(Sub() f.cmdCalculate.PerformClick()))
+        Run(Sub()
+                Assert.Equal("", f.lblSB.Text)
+                f.Close()
+            End Sub)
+    End Sub
+End Class
