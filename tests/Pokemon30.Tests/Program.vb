@@ -46,6 +46,11 @@ Public Module Program
         ui.IsBackground = True
         ui.Start()
         _ready.WaitOne()
+        ' Closing the main window at exit ends Main, rather than aborting it mid-dialog.
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                           mainForm.Invoke(New Action(AddressOf mainForm.Close))
+                                                           ui.Join(5000)
+                                                       End Sub
         _started = True
     End Sub
 
