@@ -630,7 +630,7 @@ Module Common
         ' level 50 with base 45 and 0 EVs, a stat of 120 returns 30, although IV 31 also gives
         ' 120.
         If stat = Math.Round(stat, 0) Then
-            Return Math.Floor(((stat - level - 10) * 100 / level) - (2 * base) - Math.Floor(ev / 4))
+            Return Math.Ceiling(((stat - level - 10) * 100 / level) - (2 * base) - Math.Floor(ev / 4))
         Else
             ' A fractional stat searches downward from 31 and returns the highest IV whose floored
             ' stat matches. It returns -1 when none match.
@@ -653,9 +653,9 @@ Module Common
     End Function
 
     Public Function GetNonHPStat(ByVal base As Integer, ByVal iv As Integer, ByVal ev As Integer, ByVal level As Integer, ByVal pers As Double) As Integer
-        ' The multiplier is applied before the single final floor. Base 49, IV 31, 0 EVs, level
-        ' 100 and a multiplier of 1.1 gives floor(134 * 1.1) = 147.
-        Return Math.Floor((((base * 2) + iv + Math.Floor(ev / 4)) * level / 100 + 5) * pers)
+        ' As in the games, the level part is floored before the multiplier. Base 49, IV 31, 0 EVs,
+        ' level 100 and a multiplier of 1.1 gives floor(134 * 1.1) = 147.
+        Return Math.Floor((Math.Floor(((base * 2) + iv + Math.Floor(ev / 4)) * level / 100) + 5) * pers)
     End Function
 
     Public Function GetNonHPIV(ByVal stat As Double, ByVal pers As Double, ByVal level As Integer, ByVal base As Integer, ByVal ev As Integer) As Integer
@@ -663,8 +663,8 @@ Module Common
             Dim i As Integer, newstat As Integer
             ' The loop starts from an estimate built from ceil(stat / pers) and counts down to 0.
             ' The first IV that reproduces the stat is returned.
-            For i = Math.Floor(((Math.Ceiling(stat / pers) - 5) * 100 / level) - (2 * base) - Math.Floor(ev / 4)) To 0 Step -1
-                newstat = Math.Floor(((base * 2 + i + Math.Floor(ev / 4)) * level / 100 + 5) * pers)
+            For i = Math.Ceiling(((Math.Ceiling(stat / pers) - 5) * 100 / level) - (2 * base) - Math.Floor(ev / 4)) To 0 Step -1
+                newstat = Math.Floor((Math.Floor((base * 2 + i + Math.Floor(ev / 4)) * level / 100) + 5) * pers)
                 If Math.Floor(stat) = newstat Then
                     Return i
                 End If
@@ -673,7 +673,7 @@ Module Common
             ' This mirrors GetHPIV. It returns the highest matching IV, or -1.
             Dim iv As Integer = 31, newstat As Integer
             Do
-                newstat = Math.Floor(((base * 2 + iv + Math.Floor(ev / 4)) * level / 100 + 5) * pers)
+                newstat = Math.Floor((Math.Floor((base * 2 + iv + Math.Floor(ev / 4)) * level / 100) + 5) * pers)
                 If Math.Floor(stat) = newstat Then
                     Return iv
                 End If
