@@ -66,6 +66,7 @@ Partial Public Class Calculate_Damage
         ' apply them so that changing either the move or the weather updates power and type. Any
         ' weather gives 100 power, None gives 50.
         If cboMoves.Text = "Weather Ball" Then
+            _MoveType = GetMoveType(cboMoves.Text)
             If cboWeather.SelectedIndex > 0 Then
                 txtAP.Text = 100
             Else
@@ -632,10 +633,10 @@ numEVHP.KeyPress, numEVSpA.KeyPress, numEVSpD.KeyPress, numHP.KeyPress, numSpA.K
             num = (2 / (CDbl(cboAttStage.Text) * -1 + 2))
         End If
 
-        ' On a critical hit the multiplier is capped at 1. Attack boosts are dropped but drops are
+        ' On a critical hit the multiplier is at least 1. Attack drops are ignored but boosts are
         ' kept.
         If clbAtt.CheckedItems.Contains("Critical Hit") Then
-            num = Math.Min(1, num)
+            num = Math.Max(1, num)
         End If
 
         Return num
