@@ -44,7 +44,7 @@ Public Class BaseForm
         uniqueID += 1
     End Sub
 
-    Private Sub PokeForm_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MdiChildActivate
+    Private Sub PokeForm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         SetCurrentForm(Me)
     End Sub
 
