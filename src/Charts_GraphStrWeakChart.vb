@@ -7,9 +7,9 @@ Public Class Charts_GraphStrWeakChart
             SetupForm()
 
             If CheckLoad(dsStrWeak) = True Then dsStrWeak = SelectData("Select * From StrengthWeaknessChart")
-            ' The blank first header sits over the attacking-type column. The 18 widths cover that
+            ' The "|" header sits over the attacking-type column. The 18 widths cover that
             ' column plus the 17 types, in the same order as the list passed to LoadListViewData.
-            SetupListView(lstGraph, ",Bug,Dark,Dragon,Electric,Fighting,Fire,Flying,Ghost,Grass,Ground,Ice,Normal,Poison,Psychic,Rock,Steel,Water", "50,50,50,50,50,50,50,50,50,50,50,50,50,50,50,50,50,50")
+            SetupListView(lstGraph, "|,Bug,Dark,Dragon,Electric,Fighting,Fire,Flying,Ghost,Grass,Ground,Ice,Normal,Poison,Psychic,Rock,Steel,Water", "50,50,50,50,50,50,50,50,50,50,50,50,50,50,50,50,50,50")
             SetupColumnAlign()
             lstGraph.MultiSelect = True
 
