@@ -718,12 +718,12 @@ numEVHP.KeyPress, numEVSpA.KeyPress, numEVSpD.KeyPress, numHP.KeyPress, numSpA.K
         SetStrWeak(firstType, vSortList)
         SetStrWeak(secondType, vSortList)
 
-        ' The critical flag is passed on so SetAbility can take it into account.
+        ' The critical flag is passed on so SetSpecificAbility can take it into account.
         Dim crit As Boolean = False
         If clbAtt.CheckedItems.Contains("Critical Hit") Then
             crit = True
         End If
-        SetAbility(cboPokemon2.Text.Split(" ")(0), vSortList, crit)
+        SetSpecificAbility(cboAbility2.Text, vSortList, crit)
 
         ' vSortList holds an exponent per move type. 1 gives 2x, -1 gives 0.5x, 2 gives 4x and -2
         ' gives 0.25x. A type with no key reads as Nothing, which CDbl turns into 0, so the result
