@@ -420,6 +420,7 @@ Public Class MyPokemon_Plan
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        Session("EditMyPokemon") = Nothing
         Me.Close()
     End Sub
 
