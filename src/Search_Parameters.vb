@@ -513,7 +513,7 @@ Partial Public Class Search_Parameters
 
             'Clause for Ability.
             If cboAbility.SelectedIndex <> 0 Then
-                data &= "Ability = '" & cboAbility.Text & "' AND "
+                data &= "(Ability = '" & cboAbility.Text & "' Or Ability Like '" & cboAbility.Text & "/*' Or Ability Like '*/" & cboAbility.Text & "') AND "
             End If
 
             'Clause for breeding Groups.
