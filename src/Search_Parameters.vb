@@ -551,6 +551,7 @@ Partial Public Class Search_Parameters
                 For i = 0 To temper.Rows.Count - 1
                     movedata.Add(temper.Rows(i).Item("Pokemon"))
                 Next
+                If movedata.Count = 0 Then data &= " AND Pokemon = 'None'"
 
             End If
 
