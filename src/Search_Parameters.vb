@@ -154,8 +154,7 @@ Partial Public Class Search_Parameters
 #Region " Search Clause "
 
     Public Function GetStrWeak() As String
-        ' This tests SelectedItems, while the loop below tests CheckedItems.
-        If lstStrong.SelectedItems.Count = 0 Then Return ""
+        If lstStrong.CheckedItems.Count = 0 Then Return ""
 
         Dim strTemp As String = " AND ("
         Dim pokeType1, pokeType2, multiplier As Integer
