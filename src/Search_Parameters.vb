@@ -154,8 +154,7 @@ Partial Public Class Search_Parameters
 #Region " Search Clause "
 
     Public Function GetStrWeak() As String
-        ' This tests SelectedItems, while the loop below tests CheckedItems.
-        If lstStrong.SelectedItems.Count = 0 Then Return ""
+        If lstStrong.CheckedItems.Count = 0 Then Return ""
 
         Dim strTemp As String = " AND ("
         Dim pokeType1, pokeType2, multiplier As Integer
@@ -513,7 +512,7 @@ Partial Public Class Search_Parameters
 
             'Clause for Ability.
             If cboAbility.SelectedIndex <> 0 Then
-                data &= "Ability = '" & cboAbility.Text & "' AND "
+                data &= "(Ability = '" & cboAbility.Text & "' Or Ability Like '" & cboAbility.Text & "/*' Or Ability Like '*/" & cboAbility.Text & "') AND "
             End If
 
             'Clause for breeding Groups.
@@ -551,6 +550,7 @@ Partial Public Class Search_Parameters
                 For i = 0 To temper.Rows.Count - 1
                     movedata.Add(temper.Rows(i).Item("Pokemon"))
                 Next
+                If movedata.Count = 0 Then data &= " AND Pokemon = 'None'"
 
             End If
 
