@@ -50,6 +50,8 @@ Public Module Program
         AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
                                                            mainForm.Invoke(New Action(AddressOf mainForm.Close))
                                                            ui.Join(5000)
+                                                           Environment.CurrentDirectory = Path.GetTempPath()
+                                                           Directory.Delete(dir, True)
                                                        End Sub
         _started = True
     End Sub
