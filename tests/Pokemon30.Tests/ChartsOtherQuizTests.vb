@@ -19,25 +19,29 @@ Public Class ChartsOtherQuizTests
     End Sub
 
     ''' <summary>
-    ''' Queues steps for the form named typeName; they run from the message loop of the dialog the
-    ''' next click shows, before the harness's timer sees it.
+    ''' Clicks the button and runs the steps on the dialog (a form of that type name) it shows,
+    ''' from the dialog's own message loop, before the harness's timer sees it.
     ''' </summary>
-    Private Shared Sub WhenShown(ByVal typeName As String, ByVal steps As Action(Of Form), Optional ByVal tries As Integer = 100)
-        mainForm.BeginInvoke(New Action(
-            Sub()
-                Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(o) o.GetType.Name = typeName)
-                If f IsNot Nothing Then
-                    steps(f)
-                ElseIf tries > 0 Then
-                    WhenShown(typeName, steps, tries - 1)
-                End If
-            End Sub))
+    Private Shared Sub ClickAnd(ByVal button As Button, ByVal typeName As String, ByVal steps As Action(Of Form))
+        Dim waiting As Boolean = True, look As Action = Nothing
+        look = Sub()
+                   Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(o) o.GetType.Name = typeName)
+                   If f IsNot Nothing Then
+                       waiting = False
+                       steps(f)
+                   ElseIf waiting Then
+                       mainForm.BeginInvoke(look)
+                   End If
+               End Sub
+        mainForm.BeginInvoke(look)
+        button.PerformClick()
+        waiting = False
     End Sub
 
     ''' <summary>Berry Calendar > Plant: plants each berry on the route's next free spot; gives the spots left.</summary>
     Private Shared Function Plant(ByVal cal As Other_Berries, ByVal route As String, ByVal watered As Boolean, ByVal ParamArray berries() As String) As String()
         Dim spots() As String = Nothing
-        WhenShown("Other_PlantBerries",
+        ClickAnd(cal.cmdAdd, "Other_PlantBerries",
             Sub(f)
                 Dim p = CType(f, Other_PlantBerries)
                 For Each b In berries
@@ -50,7 +54,6 @@ Public Class ChartsOtherQuizTests
                 spots = p.cboLoc.Items.Cast(Of Object).Select(Function(i) CStr(i)).ToArray()
                 p.Close()
             End Sub)
-        cal.cmdAdd.PerformClick()
         Return spots
     End Function
 
@@ -209,8 +212,7 @@ Public Class ChartsOtherQuizTests
         Assert.Equal({"Only use this if you made a mistake.  Are you sure?"}, Messages(Sub() cal.cmdRemove.PerformClick()))
         Run(Sub()
                 Assert.NotNull(Berry(cal, "103", "2"))
-                WhenShown("MessageBoxForm", Sub(box) box.DialogResult = DialogResult.Yes)
-                cal.cmdRemove.PerformClick()
+                ClickAnd(cal.cmdRemove, "MessageBoxForm", Sub(box) box.DialogResult = DialogResult.Yes)
                 Assert.Null(Berry(cal, "103", "2"))
                 Assert.Empty(Database.SelectData("Select * From MyBerries Where Route = '103'").Tables(0).Rows)
                 cal.Close()
