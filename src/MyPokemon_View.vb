@@ -5,6 +5,7 @@ Public Class MyPokemon_View
     Inherits BaseForm
 
     Private data As DataView
+    Private rows As DataTable
 
     '===========================================================================
     ' Pre-Processing
@@ -55,19 +56,22 @@ Public Class MyPokemon_View
         lvStats.Items.Clear()
         txtComments.Text = ""
 
-        For a As Int32 = 0 To dsMyPokemon.Tables(0).Rows.Count - 1 Step 1
+        ' The Hidden Power type is added to a copy shown here only, so the rows that Edit, Track
+        ' EVs and Set IVs read and save back keep the moves as saved.
+        rows = dsMyPokemon.Tables(0).Copy
+        For a As Int32 = 0 To rows.Rows.Count - 1 Step 1
             ' Only rows with a non-empty HPType are passed through CheckMove, and every move slot
             ' of such a row is checked.
-            If Not (dsMyPokemon.Tables(0).Rows(a).Item("HPType") = "") Then
-                CheckMove(dsMyPokemon.Tables(0), a, "Move1")
-                CheckMove(dsMyPokemon.Tables(0), a, "Move2")
-                CheckMove(dsMyPokemon.Tables(0), a, "Move3")
-                CheckMove(dsMyPokemon.Tables(0), a, "Move4")
+            If Not (rows.Rows(a).Item("HPType") = "") Then
+                CheckMove(rows, a, "Move1")
+                CheckMove(rows, a, "Move2")
+                CheckMove(rows, a, "Move3")
+                CheckMove(rows, a, "Move4")
             End If
         Next a
 
         'add the main data to the listview
-        LoadListViewData(lvData, dsMyPokemon.Tables(0), "Pokemon,Type,Named,Ability,Personality,HoldItem", 0, dsMyPokemon.Tables(0).Rows.Count - 1)
+        LoadListViewData(lvData, rows, "Pokemon,Type,Named,Ability,Personality,HoldItem", 0, rows.Rows.Count - 1)
     End Sub
 
     '===========================================================================
@@ -189,7 +193,7 @@ Public Class MyPokemon_View
     ' SelectRow
     Private Sub SetTheRow(ByVal selected As ListView.SelectedListViewItemCollection)
         'main set
-        data.Table = dsMyPokemon.Tables(0)
+        data.Table = rows
         ' The row is found by the first three list columns (Pokemon, Type, Named), with single
         ' quotes doubled for the filter syntax. If two rows share all three values, the filter
         ' keeps both, and callers reading data(0) get whichever comes first.
