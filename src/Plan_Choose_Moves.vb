@@ -678,12 +678,13 @@ Public Class Plan_Choose_Moves
 
         Try
             ' Hidden Power takes its type from a second dialog through Session("HiddenPower") and
-            ' is stored as "Hidden Power - Type". The key is cleared so a later pick cannot reuse
-            ' it. If the dialog leaves it unset, the suffix is empty and the text ends in " - ".
+            ' is stored as "Hidden Power - Type", without the "*" of a TM pick. The key is cleared
+            ' so a later pick cannot reuse it. If the dialog leaves it unset, the suffix is empty
+            ' and the text ends in " - ".
             If (move.StartsWith("Hidden Power")) Then
                 phf = New Plan_Choose_HiddenPower
                 phf.ShowDialog()
-                move &= " - " & CType(Session("HiddenPower"), String)
+                move = move.Trim("*"c) & " - " & CType(Session("HiddenPower"), String)
                 Session("HiddenPower") = Nothing
             End If
 
@@ -777,8 +778,9 @@ Public Class Plan_Choose_Moves
         Dim i As Integer
 
         Try
-            ' This accepts either a bare name or a formatted learned entry and reduces it to the
-            ' bare name, so "12 - Tackle (R/S)" becomes "Tackle".
+            ' This accepts either a bare name, a formatted learned entry or a Hidden Power slot
+            ' text and reduces it to the bare name, so "12 - Tackle (R/S)" becomes "Tackle" and
+            ' "Hidden Power - Fire" becomes "Hidden Power".
             If (move.Trim("*"c).EndsWith("Will-O-Wisp")) Then
                 move = "Will-O-Wisp"
             ElseIf (move.Trim("*"c).EndsWith("Double-Edge")) Then
@@ -789,6 +791,8 @@ Public Class Plan_Choose_Moves
                 move = "Lock-On"
             ElseIf (move.Trim("*"c).EndsWith("Sand-Attack")) Then
                 move = "Sand-Attack"
+            ElseIf (move.StartsWith("Hidden Power")) Then
+                move = "Hidden Power"
             ElseIf (move.Split("-"c).Length > 1) Then
                 move = move.Split("-"c)(1).Split("("c)(0).Trim.Trim("*"c)
             End If
