@@ -486,6 +486,11 @@ Public Class MyPokemon_Plan
             moves.Add(txtMove4.Text.Trim("*"c))
         End If
 
+        ' Hidden Power is looked up by its bare name, without the " - Type" its box shows.
+        For i As Integer = 0 To moves.Count - 1
+            If CStr(moves(i)).StartsWith("Hidden Power") Then moves(i) = "Hidden Power"
+        Next
+
         If moves.Count = 0 Then
             MsgBox("Please put a check in the checkbox next to the move(s) you wish to find a chain for!" & Environment.NewLine & "Only egg moves and TMs are allowed to be checked.", MsgBoxStyle.Information)
             Exit Sub
