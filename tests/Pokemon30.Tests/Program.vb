@@ -10,6 +10,8 @@ Imports System.Threading
 ''' </summary>
 Public Module Program
     Public ReadOnly Shown As New List(Of String)
+    ''' <summary>The button message boxes are answered with (Yes for a test that confirms).</summary>
+    Public Answer As DialogResult = DialogResult.OK
     Private _started As Boolean
     Private ReadOnly _ready As New ManualResetEvent(False)
 
@@ -68,7 +70,7 @@ Public Module Program
             If f.GetType.Name = "MessageBoxForm" Then
                 Dim text = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Shown.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
-                f.DialogResult = DialogResult.OK
+                f.DialogResult = Answer
                 f.Close()
             End If
         Next
