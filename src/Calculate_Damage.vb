@@ -66,6 +66,7 @@ Partial Public Class Calculate_Damage
         ' apply them so that changing either the move or the weather updates power and type. Any
         ' weather gives 100 power, None gives 50.
         If cboMoves.Text = "Weather Ball" Then
+            _MoveType = GetMoveType(cboMoves.Text)
             If cboWeather.SelectedIndex > 0 Then
                 txtAP.Text = 100
             Else
@@ -632,10 +633,10 @@ numEVHP.KeyPress, numEVSpA.KeyPress, numEVSpD.KeyPress, numHP.KeyPress, numSpA.K
             num = (2 / (CDbl(cboAttStage.Text) * -1 + 2))
         End If
 
-        ' On a critical hit the multiplier is capped at 1. Attack boosts are dropped but drops are
+        ' On a critical hit the multiplier is at least 1. Attack drops are ignored but boosts are
         ' kept.
         If clbAtt.CheckedItems.Contains("Critical Hit") Then
-            num = Math.Min(1, num)
+            num = Math.Max(1, num)
         End If
 
         Return num
@@ -718,12 +719,12 @@ numEVHP.KeyPress, numEVSpA.KeyPress, numEVSpD.KeyPress, numHP.KeyPress, numSpA.K
         SetStrWeak(firstType, vSortList)
         SetStrWeak(secondType, vSortList)
 
-        ' The critical flag is passed on so SetAbility can take it into account.
+        ' The critical flag is passed on so SetSpecificAbility can take it into account.
         Dim crit As Boolean = False
         If clbAtt.CheckedItems.Contains("Critical Hit") Then
             crit = True
         End If
-        SetAbility(cboPokemon2.Text.Split(" ")(0), vSortList, crit)
+        SetSpecificAbility(cboAbility2.Text, vSortList, crit)
 
         ' vSortList holds an exponent per move type. 1 gives 2x, -1 gives 0.5x, 2 gives 4x and -2
         ' gives 0.25x. A type with no key reads as Nothing, which CDbl turns into 0, so the result
