@@ -137,9 +137,11 @@ Public Class MyPokemon_Analyzer
             ' A team holds at most 6.
             If lvSelected.Items.Count < 6 Then
                 ' The item is cloned because one ListViewItem cannot sit in two ListViews; it is
-                ' added before it is removed.
-                lvSelected.Items.Add(selected(0).Clone)
-                lvData.Items.Remove(lvData.SelectedItems(0))
+                ' added before it is removed. The clone may come over selected, which deselects the
+                ' original, so the original is held before the add.
+                Dim item As ListViewItem = selected(0)
+                lvSelected.Items.Add(item.Clone)
+                lvData.Items.Remove(item)
             Else
                 MsgBox("You may only analyze up to 6 Pokemon total!", MsgBoxStyle.Information, Nothing)
             End If
@@ -154,8 +156,9 @@ Public Class MyPokemon_Analyzer
         Dim selected As New ListView.SelectedListViewItemCollection(lvSelected)
 
         If selected.Count = 1 Then
-            lvData.Items.Add(selected(0).Clone)
-            lvSelected.Items.Remove(lvSelected.SelectedItems(0))
+            Dim item As ListViewItem = selected(0)
+            lvData.Items.Add(item.Clone)
+            lvSelected.Items.Remove(item)
         End If
     End Sub
 

@@ -24,6 +24,7 @@ Public Class MyPokemonTests
 
     ''' <summary>Saves a level 50 Timid Pokemon with Hidden Power (Fire) as Plan_Save does, with ev Att and Speed EVs.</summary>
     Private Shared Sub Keep(ByVal poke As String, ByVal named As String, ByVal box As Integer, ByVal slot As Integer, Optional ByVal ev As Integer = 0)
+        If CheckLoad(dsPokemon) Then LoadPokemonNames()
         Dim s As DataRow = dsPokemon.Tables(0).Select("Pokemon = '" & poke & "'")(0)
         Dim c As New PokemonContainer(poke, s("Number"), "Hidden Power", "Thunderbolt", "Surf", "", "Fire", s("Ability").Split("/"c)(0), "Timid", "None")
         c.Type = "Not Specified" : c.Name = named : c.Box = box : c.Slot = slot
@@ -313,9 +314,10 @@ Public Class MyPokemonTests
                 Keep("Gyarados", "Team Gyara", 0, 0)
                 Dim a = OpenChild(Of MyPokemon_Analyzer)(mainForm.miMyPokemon_Analyze)
                 For Each named As String In {"Team Pika", "Team Gyara"}
-                    ' What Select does; under Mono its clone keeps the selection, so Select itself throws.
-                    a.lvSelected.Items.Add(CType(Pick(a.lvData, named).Clone, ListViewItem))
+                    Pick(a.lvData, named)
+                    a.cmdSelect.PerformClick()
                 Next
+                Assert.Equal(2, a.lvSelected.Items.Count)
                 a.cmdAnalyze.PerformClick()
                 Assert.Equal({"Electric (1)"}, a.lst4xW.Items.Cast(Of String))
                 Assert.Equal({"Ground (1)", "Rock (1)"}, a.lst2xW.Items.Cast(Of String))
