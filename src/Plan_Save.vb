@@ -31,9 +31,10 @@ Partial Public Class Plan_Save
 				txtComments.Text = edit.Comments
 				cboGender.SelectedItem = edit.Gender
 				' Setting the box raises cboBox_SelectedIndexChanged, which rebuilds the slot
-				' list, so the slot must be selected after the box or it is lost.
-				cboBox.SelectedItem = edit.Box
-				cboSlot.SelectedItem = edit.Slot
+				' list, so the slot must be selected after the box or it is lost. Box and slot 0 are
+				' stored for "N/A".
+				cboBox.SelectedItem = IIf(edit.Box = 0, "N/A", edit.Box)
+				cboSlot.SelectedItem = IIf(edit.Slot = 0, "N/A", edit.Slot)
 
 				numLevel.Text = CStr(edit.Level)
 				tbLevel.Value = edit.Level

@@ -230,7 +230,7 @@ Public Class MyPokemonTests
     <Fact>
     Public Sub ViewEditSavesTheChangesThroughPlan()
         Dim shown = Messages(Sub()
-                                 Keep("Pikachu", "Edit Pika", 12, 3)
+                                 Keep("Pikachu", "Edit Pika", 0, 0)
                                  Dim v = OpenChild(Of MyPokemon_View)(mainForm.miMyPokemon_View)
                                  Pick(v.lvData, "Edit Pika")
                                  v.cmdEdit.PerformClick()
@@ -245,7 +245,7 @@ Public Class MyPokemonTests
                                  Assert.True(p.IsDisposed)
                                  Assert.Null(Saved("Edit Pika"))
                                  Dim row As DataRow = Saved("Edit Pika 2")
-                                 Assert.Equal({12, 3, 60}, {CInt(row("Box")), CInt(row("Slot")), CInt(row("Level"))})
+                                 Assert.Equal({0, 0, 60}, {CInt(row("Box")), CInt(row("Slot")), CInt(row("Level"))})
                                  Assert.Equal({"Hidden Power", "Fire"}, {row("Move1"), row("HPType")})
                                  Pick(v.lvData, "Edit Pika 2")
                                  v.Close()
