@@ -28,7 +28,7 @@ Public Class CalculateTests
                 Assert.Equal({"29 ~ 31", "30 ~ 31", "29 ~ 31"}, Cells(f.lvIV2))
                 Assert.Equal("Average IV: 29.2 ~ 31.0", f.lblAvg.Text)
                 f.cmdHiddenPower.PerformClick()
-                Dim h = CType(mainForm.MdiChildren.Last(Function(c) TypeOf c Is Calculate_Hidden_Power), Calculate_Hidden_Power)
+                Dim h = Child(Of Calculate_Hidden_Power)()
                 Assert.Equal({"29", "29", "29", "29", "30", "29"}, {h.numHP.Text, h.numAtt.Text, h.numDef.Text, h.numSpA.Text, h.numSpD.Text, h.numSpeed.Text})
                 h.Close()
                 f.Close()

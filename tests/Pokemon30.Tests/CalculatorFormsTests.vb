@@ -29,7 +29,7 @@ Public Class CalculatorFormsTests
                 s.numSpA.Text = "0" : s.numSpD.Text = "17" : s.numSpeed.Text = "9"
                 s.cmdCalculate.PerformClick()
                 s.cmdHiddenPower.PerformClick()
-                Dim f = CType(mainForm.MdiChildren.Last(Function(c) TypeOf c Is Calculate_Hidden_Power), Calculate_Hidden_Power)
+                Dim f = Child(Of Calculate_Hidden_Power)()
                 Assert.Equal({"30", "2", "31", "0", "17", "9"}, {f.numHP.Text, f.numAtt.Text, f.numDef.Text, f.numSpA.Text, f.numSpD.Text, f.numSpeed.Text})
                 f.Close()
                 s.Close()

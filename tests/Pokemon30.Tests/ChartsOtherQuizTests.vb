@@ -1,5 +1,4 @@
 Imports System.Globalization
-Imports System.Reflection
 
 ''' <summary>Charts, Other, Quiz and Help menus, used through their forms as a user would.</summary>
 Public Class ChartsOtherQuizTests
@@ -12,11 +11,6 @@ Public Class ChartsOtherQuizTests
         Dim item = list.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = first)
         Return item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray()
     End Function
-
-    ''' <summary>Raises a protected event method, as the user's click or the clock would.</summary>
-    Private Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
-        target.GetType.GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {e})
-    End Sub
 
     ''' <summary>
     ''' Clicks the button and runs the steps on the dialog (a form of that type name) it shows,
@@ -156,7 +150,7 @@ Public Class ChartsOtherQuizTests
                 ' The level and game tag are cut off to name the move.
                 f.lstLearned.SelectedItem = "19 - Smokescreen (F/L)"
                 f.cmdMove.PerformClick()
-                Dim s = CType(mainForm.MdiChildren.Last(Function(c) TypeOf c Is Search_Moves), Search_Moves)
+                Dim s = Child(Of Search_Moves)()
                 Assert.Equal({"Smokescreen"}, s.lvBasicData.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
                 Assert.Equal("Lowers the foe's accuracy using smoke, ink, etc.", s.txtDesc.Text)
                 s.Close()

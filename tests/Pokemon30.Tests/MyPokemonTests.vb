@@ -14,14 +14,6 @@ Public Class MyPokemonTests
         tm.Start()
     End Sub
 
-    Private Shared Sub Click(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
-    Private Shared Function Child(Of T As Form)() As T
-        Return CType(mainForm.MdiChildren.Last(Function(f) TypeOf f Is T), T)
-    End Function
-
     ''' <summary>Saves a level 50 Timid Pokemon with Hidden Power (Fire) as Plan_Save does, with ev Att and Speed EVs.</summary>
     Private Shared Sub Keep(ByVal poke As String, ByVal named As String, ByVal box As Integer, ByVal slot As Integer, Optional ByVal ev As Integer = 0)
         If CheckLoad(dsPokemon) Then LoadPokemonNames()
@@ -140,9 +132,9 @@ Public Class MyPokemonTests
                                                              s.numEVSpA.Text = "252"
                                                              WhenShown(Of MyPokemon_ViewBoxes)(Sub(b)
                                                                                                    b.cboBox.SelectedItem = 11
-                                                                                                   Click(b.pb1)
+                                                                                                   Raise(b.pb1, "OnClick", EventArgs.Empty)
                                                                                                    b.cmdChoose.PerformClick()
-                                                                                                   Click(b.pb2)
+                                                                                                   Raise(b.pb2, "OnClick", EventArgs.Empty)
                                                                                                    b.cmdChoose.PerformClick()
                                                                                                End Sub)
                                                              s.cmdChooseBoxSlot.PerformClick()
@@ -339,16 +331,16 @@ Public Class MyPokemonTests
                                  Answer = DialogResult.Yes
                                  Try
                                      ' Onto a taken slot the two swap; onto an empty one it just moves.
-                                     Click(b.pb1) : b.cmdMoveTo.PerformClick() : Click(b.pb2)
-                                     Click(b.pb1) : b.cmdMoveTo.PerformClick() : Click(b.pb4)
-                                     Click(b.pb2) : b.cmdRemove.PerformClick()
+                                     Raise(b.pb1, "OnClick", EventArgs.Empty) : b.cmdMoveTo.PerformClick() : Raise(b.pb2, "OnClick", EventArgs.Empty)
+                                     Raise(b.pb1, "OnClick", EventArgs.Empty) : b.cmdMoveTo.PerformClick() : Raise(b.pb4, "OnClick", EventArgs.Empty)
+                                     Raise(b.pb2, "OnClick", EventArgs.Empty) : b.cmdRemove.PerformClick()
                                  Finally
                                      Answer = DialogResult.OK
                                  End Try
                                  Assert.Equal({"1", "2", "3", "4,26"}, {CStr(b.pb1.Tag), CStr(b.pb2.Tag), CStr(b.pb3.Tag), CStr(b.pb4.Tag)})
                                  Assert.Equal({0, 0}, {CInt(Saved("Box Pika")("Box")), CInt(Saved("Box Pika")("Slot"))})
                                  Assert.Equal({13, 4}, {CInt(Saved("Box Rai")("Box")), CInt(Saved("Box Rai")("Slot"))})
-                                 Click(b.pb4)
+                                 Raise(b.pb4, "OnClick", EventArgs.Empty)
                                  b.cmdEdit.PerformClick()
                                  Dim p = Child(Of MyPokemon_Plan)()
                                  Assert.Equal("Raichu - #26", p.cboPokemon.Text)

@@ -31,8 +31,18 @@ Public Module Program
 
     Public Function OpenChild(Of T As Form)(ByVal menu As MenuItem) As T
         menu.PerformClick()
+        Return Child(Of T)()
+    End Function
+
+    ''' <summary>The child window of type T opened last.</summary>
+    Public Function Child(Of T As Form)() As T
         Return CType(mainForm.MdiChildren.Last(Function(f) TypeOf f Is T), T)
     End Function
+
+    ''' <summary>Raises a protected event method (OnClick, OnDoubleClick, OnTick...), as the user's click or the clock would.</summary>
+    Public Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
+        target.GetType.GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {e})
+    End Sub
 
     Private Sub Start()
         Dim dir As String = Path.Combine(Path.GetTempPath(), "pokemon30-tests-" & Guid.NewGuid.ToString("N"))

@@ -1,10 +1,5 @@
 ''' <summary>The Search menu's forms, used through their controls as a user would.</summary>
 Public Class SearchTests
-    ''' <summary>Raises a control's event the way a click on it does (header click, double-click).</summary>
-    Private Sub Raise(ByVal c As Control, ByVal onEvent As String, ByVal e As EventArgs)
-        c.GetType.GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
-    End Sub
-
     Private Function Column(ByVal lv As ListView, ByVal i As Integer) As String()
         Return lv.Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems(i).Text).ToArray()
     End Function
