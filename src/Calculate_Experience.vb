@@ -69,10 +69,19 @@ Public Class Calculate_Experience
             ' Only the combo text before the first space is matched.
             cmdExp.Parameters.Add("@Poke", OleDb.OleDbType.VarChar).Value = cboPokemon.Text.Split(" "c)(0)
 
-            ' The level text is coerced to a number, so empty level text or an unknown name (no
-            ' row 0) throws and is only logged. Example: BaseXP 64, level 10, trainer and traded
+            ' Empty level text or an unknown name (no row 0) is reported in the label before
+            ' calculating. Example: BaseXP 64, level 10, trainer and traded
             ' gives 64*10*1.5*1.5/7 = 205.7, which CInt rounds to 206.
-            Experience = CInt(SelectData(cmdExp).Tables(0).Rows(0).Item("BaseXP") * numLevel.Text * traintimes * poketimes / 7)
+            If Not IsNumeric(numLevel.Text) Then
+                lblCalc.Text = "Please enter a level."
+                Exit Sub
+            End If
+            Dim dtExp As System.Data.DataTable = SelectData(cmdExp).Tables(0)
+            If dtExp.Rows.Count = 0 Then
+                lblCalc.Text = "No Pokemon found with that name."
+                Exit Sub
+            End If
+            Experience = CInt(dtExp.Rows(0).Item("BaseXP") * numLevel.Text * traintimes * poketimes / 7)
             If cbegg.Checked = True Then
                 ' Integer *= 1.5 rounds again, after the first rounding, so the lucky egg bonus is
                 ' applied to an already rounded value: 206 becomes 309.
