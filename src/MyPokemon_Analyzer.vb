@@ -60,7 +60,7 @@ Public Class MyPokemon_Analyzer
     Private Sub CheckMove(ByRef data As DataTable, ByVal i As Integer, ByVal col As String)
         ' The " (type)" suffix added here is stripped again by ValidateMove before any table
         ' lookup.
-        If data.Rows(i)(col).StartsWith("Hidden Power") Then
+        If data.Rows(i)(col).StartsWith("Hidden Power") AndAlso Not data.Rows(i)(col).EndsWith(" (" & data.Rows(i)("HPType") & ")") Then
             data.Rows(i)(col) = data.Rows(i)(col) & " (" & data.Rows(i)("HPType") & ")"
         End If
     End Sub
@@ -343,28 +343,28 @@ Public Class MyPokemon_Analyzer
     Private Function GetValidMoves(ByVal move1 As String, ByVal move2 As String, ByVal move3 As String, ByVal move4 As String, ByVal row As Integer) As ArrayList
         Dim move As New ArrayList
         Dim dv As New DataView(dsMoves.Tables(0))
-        dv.RowFilter = "Move = '" & move1 & "'"
+        dv.RowFilter = "Move = '" & move1.Replace("'", "''") & "'"
 
         'Move1
         If dv.Count <> 0 AndAlso dv(0)("AP") <> -1 AndAlso GetMoveType(move1, row) <> "Normal" Then
             move.Add(move1)
         End If
 
-        dv.RowFilter = "Move = '" & move2 & "'"
+        dv.RowFilter = "Move = '" & move2.Replace("'", "''") & "'"
 
         'Move2
         If dv.Count <> 0 AndAlso dv(0)("AP") <> -1 AndAlso GetMoveType(move2, row) <> "Normal" Then
             move.Add(move2)
         End If
 
-        dv.RowFilter = "Move = '" & move3 & "'"
+        dv.RowFilter = "Move = '" & move3.Replace("'", "''") & "'"
 
         'Move3
         If dv.Count <> 0 AndAlso dv(0)("AP") <> -1 AndAlso GetMoveType(move3, row) <> "Normal" Then
             move.Add(move3)
         End If
 
-        dv.RowFilter = "Move = '" & move4 & "'"
+        dv.RowFilter = "Move = '" & move4.Replace("'", "''") & "'"
 
         'Move4
         If dv.Count <> 0 AndAlso dv(0)("AP") <> -1 AndAlso GetMoveType(move4, row) <> "Normal" Then
@@ -506,7 +506,7 @@ Public Class MyPokemon_Analyzer
     Private Function GetMoveType(ByVal move As String, ByVal i As Integer) As String
         Dim result As String
         Dim dv As New DataView(dsMoves.Tables(0))
-        dv.RowFilter = "Move = '" & move & "'"
+        dv.RowFilter = "Move = '" & move.Replace("'", "''") & "'"
         'Set Move Type
         If dv.Count = 0 Then : Return "Normal"
         Else : result = dv(0)("Type")
