@@ -386,9 +386,9 @@ Public Class MyPokemon_Plan
             personality = cboPersonality.Text.Split(CChar(">"))(1).Trim
         End If
 
-        ' Splitting on "-" strips the " - type" suffix that SetHPType adds, so a move is saved as
+        ' Splitting on " - " strips the " - type" suffix that SetHPType adds, so a move is saved as
         ' "Hidden Power" with its type kept separately.
-        Dim temp As New PokemonContainer(cboPokemon.Text.Split(CChar("-"))(0).Trim, CInt(dsPokemon.Tables(0).Rows(cboPokemon.SelectedIndex)("Number")), txtMove1.Text.Split(CChar("-"))(0).Trim, txtMove2.Text.Split(CChar("-"))(0).Trim, txtMove3.Text.Split(CChar("-"))(0).Trim, txtMove4.Text.Split(CChar("-"))(0).Trim, HPType, cboAbility.Text, personality, cboHoldItem.Text)
+        Dim temp As New PokemonContainer(cboPokemon.Text.Split(New String() {" - "}, StringSplitOptions.None)(0).Trim, CInt(dsPokemon.Tables(0).Rows(cboPokemon.SelectedIndex)("Number")), txtMove1.Text.Split(New String() {" - "}, StringSplitOptions.None)(0).Trim, txtMove2.Text.Split(New String() {" - "}, StringSplitOptions.None)(0).Trim, txtMove3.Text.Split(New String() {" - "}, StringSplitOptions.None)(0).Trim, txtMove4.Text.Split(New String() {" - "}, StringSplitOptions.None)(0).Trim, HPType, cboAbility.Text, personality, cboHoldItem.Text)
 
         Session("SavePokemon") = temp
         Session("SelectedPokemon") = cboPokemon.SelectedIndex
