@@ -236,6 +236,7 @@ Public Class MyPokemon_View
             'open the edit form
             Dim frmEV As New Plan_TrackEVs
             frmEV.ShowDialog()
+            frmEV.Dispose()
         End If
     End Sub
 
@@ -249,6 +250,7 @@ Public Class MyPokemon_View
             'open the edit form
             Dim frmEV As New Plan_SetIVs
             frmEV.ShowDialog()
+            frmEV.Dispose()
         End If
     End Sub
 
