@@ -222,7 +222,7 @@ Public Class MyPokemon_ViewBoxes
                 If mResponse = MsgBoxResult.Cancel Then
                     cmdMoveTo.Enabled = True
                     cmdRemove.Enabled = True
-                    cmdEdit.Enabled = True
+                    cmdEdit.Enabled = Session("BoxMode") Is Nothing
                     Exit Sub
                 End If
 
@@ -258,7 +258,7 @@ Public Class MyPokemon_ViewBoxes
                     MsgBox("Move Complete!")
                     cmdMoveTo.Enabled = True
                     cmdRemove.Enabled = True
-                    cmdEdit.Enabled = True
+                    cmdEdit.Enabled = Session("BoxMode") Is Nothing
                     _loaded = False
                     LoadBoxes()
                     Exit Sub
