@@ -224,6 +224,6 @@ Partial Public Class Other_ExpChart
 
     Private Sub Other_ExpChart_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' Stops ticks once the form starts closing.
-        _timer.Stop()
+        If _timer IsNot Nothing Then _timer.Stop()
     End Sub
 End Class
