@@ -415,7 +415,7 @@ Public Class Other_Pokedex
                         dr(0) = CStr(level) & " - " & dtRSMoves.Rows(i).Item("Move") & " (R/S/E)"
                         dtTemp.Rows.Add(dr)
                     End If
-                ElseIf Not level = gLevel And level > 0 Then
+                ElseIf (Not level = gLevel Or level = rLevel) And level > 0 Then
                     If level < 10 Then
                         Dim dr As DataRow = dtTemp.NewRow
                         dr(0) = "0" & CStr(level) & " - " & dtRSMoves.Rows(i).Item("Move") & " (R/S)"
@@ -427,8 +427,8 @@ Public Class Other_Pokedex
                     End If
                 End If
                 ' The row's R_Level value is listed under the (F/L) tag whenever RS_Level differs
-                ' from G_Level.
-                If Not level = gLevel And rLevel > 0 Then
+                ' from G_Level, or when RS_Level, R_Level and G_Level all agree.
+                If (Not level = gLevel Or level = rLevel) And rLevel > 0 Then
                     If rLevel < 10 Then
                         Dim dr As DataRow = dtTemp.NewRow
                         dr(0) = "0" & CStr(rLevel) & " - " & dtRSMoves.Rows(i).Item("Move") & " (F/L)"
@@ -439,8 +439,9 @@ Public Class Other_Pokedex
                         dtTemp.Rows.Add(dr)
                     End If
                 End If
-                ' Emerald-only entries appear only for rows whose RS_Level is -1.
-                If Not level = emLevel And emLevel > 0 And level = -1 Then
+                ' Emerald-only entries appear for rows whose RS_Level is -1, or whose RS_Level,
+                ' R_Level and G_Level agree.
+                If Not level = emLevel And emLevel > 0 And (level = -1 Or level = gLevel And level = rLevel) Then
                     If emLevel < 10 Then
                         Dim dr As DataRow = dtTemp.NewRow
                         dr(0) = "0" & CStr(emLevel) & " - " & dtRSMoves.Rows(i).Item("Move") & " (Em)"
