@@ -136,15 +136,21 @@ Public Class ParentForm
             Dim currentDirectory As String = System.Environment.CurrentDirectory
             ofBackGround.InitialDirectory = currentForm.GetBackGroundLocation
             ofBackGround.Filter = "*.jpg;*.gif;*.bmp;*.png|*.jpg;*.gif;*.bmp;*.png"
-            ofBackGround.ShowDialog()
-            If Not (ofBackGround.FileName Is Nothing) AndAlso ofBackGround.FileName <> "" Then
-                ' The image is loaded before the location is stored, so a file that cannot be read
-                ' as a bitmap throws before the form records it.
-                Dim i As System.Drawing.Image = New System.Drawing.Bitmap(ofBackGround.FileName)
-                currentForm.SetBackGroundLocation(ofBackGround.FileName)
-                currentForm.BackgroundImage = i
-            End If
-            System.Environment.CurrentDirectory = currentDirectory
+            Try
+                If ofBackGround.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso Not (ofBackGround.FileName Is Nothing) AndAlso ofBackGround.FileName <> "" Then
+                    ' The image is loaded before the location is stored, so a file that cannot be read
+                    ' as a bitmap throws before the form records it.
+                    Dim i As System.Drawing.Image = New System.Drawing.Bitmap(ofBackGround.FileName)
+                    currentForm.SetBackGroundLocation(ofBackGround.FileName)
+                    Dim oldImage As System.Drawing.Image = currentForm.BackgroundImage
+                    currentForm.BackgroundImage = i
+                    If Not oldImage Is Nothing Then oldImage.Dispose()
+                End If
+            Catch ex As Exception
+                Common.LogError(ex)
+            Finally
+                System.Environment.CurrentDirectory = currentDirectory
+            End Try
         End If
     End Sub
     Private Sub miEdit_Form_ClrBG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miEdit_Form_ClrBG.Click
@@ -503,7 +509,7 @@ Public Class ParentForm
                 responseStream.Close()
                 ' Any response whose text does not begin with this build's version text counts as
                 ' a newer release.
-                If Not blah.StartsWith(CStr(_Version)) Then MsgBox("A new update is available at http://www.dralaro.example/!", MsgBoxStyle.Exclamation)
+                If Not blah.StartsWith(_Version.ToString(System.Globalization.CultureInfo.InvariantCulture)) Then MsgBox("A new update is available at http://www.dralaro.example/!", MsgBoxStyle.Exclamation)
 
             Catch ex As Exception
             End Try
@@ -538,10 +544,11 @@ Public Class ParentForm
         ElseIf CDbl(tmpDataView.Item(0).Item("Value")) <> _Version Then
             ' Any mismatch, older or newer, triggers the upgrade. Errors from the write below
             ' reach the Load handler.
+            Dim hasUpdateFile As Boolean = System.IO.File.Exists("Update.mdb")
             UpdateDatabase()
             Dim OleDbCommand As New OleDb.OleDbCommand
             OleDbCommand.CommandText = "Update Settings Set [Value] = '" & _Version & "' Where [Index] = 5"
-            Database.UpdateData(OleDbCommand)
+            If hasUpdateFile Then Database.UpdateData(OleDbCommand)
         End If
     End Sub
     Private Sub UpdateDatabase()

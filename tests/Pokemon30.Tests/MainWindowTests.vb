@@ -30,7 +30,8 @@ Public Class MainWindowTests
                         Shown.Clear()
                         mainForm.Show()
                         Assert.Equal({"Updating database...", said}, Shown)
-                        Assert.Equal({"N", "N", "Y", "N", "", "3.02", "new"}, Sql("Select [Value] From Settings Order By [Index]"))
+                        ' Without Update.mdb the version stays old, so the upgrade is tried again at the next start.
+                        Assert.Equal({"N", "N", "Y", "N", "", If(said = "Update successful!", "3.02", "3.01"), "new"}, Sql("Select [Value] From Settings Order By [Index]"))
                         Assert.Equal({"Oran"}, Sql("Select Berry From MyBerries"))
                         Assert.Equal({"Sparky"}, Sql("Select Named From MyPokemon"))
                         Assert.False(File.Exists("Update.mdb"))
@@ -124,9 +125,15 @@ Public Class MainWindowTests
         Dim back As Drawing.Color = Drawing.Color.FromArgb(10, 20, 200), fore As Drawing.Color = Drawing.Color.FromArgb(250, 240, 5)
         Run(Sub()
                 Dim f = OpenChild(Of Calculate_SB_URA)(mainForm.miCalculate_SB_URA), pic As String = Path.GetFullPath("Pics/RS/1.gif")
-                Choose(mainForm.miEdit_Button_BC, Sub() mainForm.cdColors.Color = back)
-                Choose(mainForm.miEdit_Button_FC, Sub() mainForm.cdColors.Color = fore)
-                Choose(mainForm.miEdit_Form_BG, Sub() mainForm.ofBackGround.FileName = pic)
+                Choose(mainForm.miEdit_Button_BC, Sub(d) mainForm.cdColors.Color = back)
+                Choose(mainForm.miEdit_Button_FC, Sub(d) mainForm.cdColors.Color = fore)
+                ' As a user does: type the picture's folder and open it, then type the picture.
+                Choose(mainForm.miEdit_Form_BG, Sub(d)
+                                                    Dim name = d.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                                                    name.Text = Path.GetDirectoryName(pic)
+                                                    d.AcceptButton.PerformClick()
+                                                    name.Text = pic
+                                                End Sub)
                 mainForm.miEdit_SaveAll.PerformClick()
                 f.Close()
                 f = OpenChild(Of Calculate_SB_URA)(mainForm.miCalculate_SB_URA)
@@ -163,11 +170,11 @@ Public Class MainWindowTests
             End Sub)
     End Sub
 
-    ''' <summary>Clicks the menu item and answers the colour or file dialog it shows with OK, once the choice is made in it.</summary>
-    Private Shared Sub Choose(ByVal menu As MenuItem, ByVal choice As Action)
+    ''' <summary>Clicks the menu item and answers the colour or file dialog it shows with OK (a file dialog's Open), once the choice is made in it.</summary>
+    Private Shared Sub Choose(ByVal menu As MenuItem, ByVal choice As Action(Of Form))
         WhenShown(Of Form)(Sub(d)
-                               choice()
-                               d.DialogResult = DialogResult.OK
+                               choice(d)
+                               If d.AcceptButton Is Nothing Then d.DialogResult = DialogResult.OK Else d.AcceptButton.PerformClick()
                            End Sub)
         menu.PerformClick()
     End Sub
