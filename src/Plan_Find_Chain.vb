@@ -36,11 +36,12 @@ Public Class Plan_Find_Chain
             Dim dv As New DataView(dsTM.Tables(0))
             Dim i As Integer
             For i = 0 To _moves.Count - 1
-                dv.RowFilter = "Move = '" & _moves(i) & "'"
+                dv.RowFilter = "Move = '" & CStr(_moves(i)).Replace("'", "''") & "'"
                 If dv.Count > 0 Then
                     Dim choose As New Plan_Chain_Choose
                     choose.themove = _moves(i)
                     choose.ShowDialog()
+                    choose.Dispose()
                     ' Only a numeric answer records a TM holder for the move. GetChainStart then
                     ' also accepts that move, whatever its level, from the creature with this
                     ' number.
@@ -357,7 +358,7 @@ Public Class Plan_Find_Chain
         For n = 0 To group.Length - 1
             ' Rows with RS_Level 0 are skipped. If none remain, chainCheck(0) throws and the catch
             ' shows the move name followed by "*".
-            chainCheck.RowFilter = "Number = " & num & " AND Move = '" & group(n) & "' AND RS_Level <> 0"
+            chainCheck.RowFilter = "Number = " & num & " AND Move = '" & CStr(group(n)).Replace("'", "''") & "' AND RS_Level <> 0"
             Try
                 ' Only -1 in all four level columns is shown as "Evolve". A row with -1 in only
                 ' some columns goes through the level branch.
@@ -383,12 +384,12 @@ Public Class Plan_Find_Chain
                             newVal = String.Format("{1} - Lv.{0} (R/S)", newVal & L1, chainCheck(0)("Move"))
                         End If
                         If (L1 <> L3) And (L2 >= 1) Then
-                            If L2 < 10 Then newVal &= "0"
-                            newVal = String.Format("{1} - Lv.{0} (F/L)", newVal & L2, chainCheck(0)("Move"))
+                            If newVal <> "" Then newVal &= ", "
+                            newVal &= String.Format("{1} - Lv.{0} (F/L)", IIf(L2 < 10, "0", "") & L2, chainCheck(0)("Move"))
                         End If
                         If (L1 <> L4) And (L4 >= 1) Then
-                            If L4 < 10 Then newVal &= "0"
-                            newVal = String.Format("{1} - Lv.{0} (Em)", newVal & L4, chainCheck(0)("Move"))
+                            If newVal <> "" Then newVal &= ", "
+                            newVal &= String.Format("{1} - Lv.{0} (Em)", IIf(L4 < 10, "0", "") & L4, chainCheck(0)("Move"))
                         End If
                     End If
                     makeMove &= newVal & ","
@@ -499,10 +500,10 @@ Public Class Plan_Find_Chain
         Dim finChange As String
         finChange = " AND Pokemon not in ("
         For i = 0 To prev.Count - 1
-            finChange &= "'" & prev.GetKey(i) & "',"
+            finChange &= "'" & CStr(prev.GetKey(i)).Replace("'", "''") & "',"
         Next
         For i = 0 To last.Count - 1
-            finChange &= "'" & last.GetKey(i) & "',"
+            finChange &= "'" & GetPoke(CInt(last.GetKey(i))).Replace("'", "''") & "',"
         Next
         If finChange.EndsWith("(") Then
             finChange = ""
@@ -536,7 +537,7 @@ Public Class Plan_Find_Chain
                 ' The value kept for each candidate is the needed moves it learns by level or
                 ' through the -1 marker. These become what this link passes down, and the value
                 ' may be "".
-                pokeList2.RowFilter = "Number = " & list1.GetKey(i) & " AND Move = '" & moves(k) & "' AND (RS_Level > 0 or RS_Level = -1)"
+                pokeList2.RowFilter = "Number = " & list1.GetKey(i) & " AND Move = '" & CStr(moves(k)).Replace("'", "''") & "' AND (RS_Level > 0 or RS_Level = -1)"
                 If pokeList2.Count > 0 Then
                     tempString &= moves(k) & ","
                 End If
@@ -547,9 +548,9 @@ Public Class Plan_Find_Chain
         Dim selChange1 As String = ""
         For i = 0 To _moves.Count - 1
             If i = _moves.Count - 1 Then
-                selChange1 &= "(Move = '" & _moves(i) & "' and RG_MoveTutor = 'N' and Em_MoveTutor = 'N')"
+                selChange1 &= "(Move = '" & CStr(_moves(i)).Replace("'", "''") & "' and RG_MoveTutor = 'N' and Em_MoveTutor = 'N')"
             Else
-                selChange1 &= "(Move = '" & _moves(i) & "' and RG_MoveTutor = 'N' and Em_MoveTutor = 'N') OR "
+                selChange1 &= "(Move = '" & CStr(_moves(i)).Replace("'", "''") & "' and RG_MoveTutor = 'N' and Em_MoveTutor = 'N') OR "
             End If
         Next
         ' Walks backwards because RemoveAt shifts the entries after it.
@@ -631,6 +632,7 @@ Public Class Plan_Find_Chain
         ' BeginSearch adds these numbers again on every run, so clearing them here keeps them from
         ' piling up across clicks.
         _dontInclude.Clear()
+        theChains.Clear()
         BeginSearch()
     End Sub
 End Class
