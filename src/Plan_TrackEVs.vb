@@ -252,6 +252,7 @@ Public Class Plan_TrackEVs
                         MsgBox("No more than 255 EVs can be assigned to each stat!", MsgBoxStyle.Critical)
                         ' Setting the text here fires this handler again with the clamped value.
                         Me.Controls(i).Text = "255"
+                        Exit Sub
                     End If
                 End If
             End If
