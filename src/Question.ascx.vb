@@ -57,6 +57,7 @@ Public Class Question
 
         ' The control's height ends at the bottom of the last choice.
         Me.Height = top
+        Me.myHeight = top
     End Sub
 
     Public Sub AddPicture(ByVal p As PictureBox)
