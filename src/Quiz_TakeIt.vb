@@ -10,6 +10,7 @@ Partial Public Class Quiz_TakeIt
     End Sub
 
     Private currentQuestion As Question
+    Private currentImage As Image
     Private qnum As Integer = 1
     Private time As Integer
     Private score As Integer = 0
@@ -127,6 +128,8 @@ Partial Public Class Quiz_TakeIt
         'not follow a pattern (like stop at five then go to six). also call the question methods, not interchangeable.
         Try
             Controls.Remove(currentQuestion)
+            If currentQuestion IsNot Nothing Then currentQuestion.Dispose()
+            If currentImage IsNot Nothing Then currentImage.Dispose()
             ' Questions 1-10 cycle through the five question types twice. Question 11 ends the
             ' quiz instead of showing a question.
             Select Case qnum
@@ -191,6 +194,7 @@ Partial Public Class Quiz_TakeIt
         Dim imagpath As String
         imagpath = dsPokemon.Tables(0).Rows(ranNum).Item("Number")
         Dim picc As Image = New Bitmap("Pics/RS/" & imagpath & ".gif")
+        currentImage = picc
         aPic = New PictureBox
         aPic.Image = picc
         aPic.Height = 75
@@ -237,6 +241,7 @@ Partial Public Class Quiz_TakeIt
         Dim imagpath As String
         imagpath = dsPokemon.Tables(0).Rows(ranNum).Item("Number")
         Dim picc As Image = New Bitmap("Pics/RS/" & imagpath & ".gif")
+        currentImage = picc
         aPic = New PictureBox
         aPic.Image = picc
         aPic.Height = 75
@@ -289,7 +294,7 @@ Partial Public Class Quiz_TakeIt
         evos = tmp.Split(">")
         ' Retry until the creature has an evolution chain and is not the last stage. Only then
         ' does evos(i + 1) exist below.
-        While tmp = "None" OrElse StringContains(evos(evos.Length - 1), dsPokemon.Tables(0).Rows(ranNum).Item("Pokemon"), 0)
+        While answer3.Contains(ranNum) OrElse tmp = "None" OrElse StringContains(evos(evos.Length - 1), dsPokemon.Tables(0).Rows(ranNum).Item("Pokemon"), 0)
             ranNum = GetRandom(0, 385)
             tmp = dsPokemon.Tables(0).Rows(ranNum).Item("Evolution")
             evos = tmp.Split(">")
@@ -300,6 +305,7 @@ Partial Public Class Quiz_TakeIt
         Dim imagpath As String
         imagpath = dsPokemon.Tables(0).Rows(ranNum).Item("Number")
         Dim picc As Image = New Bitmap("Pics/RS/" & imagpath & ".gif")
+        currentImage = picc
         aPic = New PictureBox
         aPic.Image = picc
         aPic.Height = 75
@@ -322,7 +328,7 @@ Partial Public Class Quiz_TakeIt
         ' name must exist as a row, or Item(0) throws and the question is not shown.
         objview.RowFilter = ("Pokemon = '" & tmp.Replace("'", "''") & "'")
         Dim possibilities As New ArrayList
-        possibilities.Add(objview.Item(0).Item("Pokemon")) 'begin to load possible answers. the first will be the answer
+        possibilities.Add(dsPokemon.Tables(0).Rows.IndexOf(objview.Item(0).Row)) 'begin to load possible answers. the first will be the answer
         'now we need 4 more possibilities that CANNOT evolve at that level into anything.
         For i = 1 To 4
             Dim ran As Integer
@@ -395,6 +401,7 @@ Partial Public Class Quiz_TakeIt
         ' This uses the Shadow image set instead of the RS set used by the other question types,
         ' so the picture does not give away the name.
         Dim picc As Image = New Bitmap("Pics/Shadow/" & imagpath & ".gif")
+        currentImage = picc
         aPic = New PictureBox
         aPic.Image = picc
         aPic.Height = 75
