@@ -33,17 +33,27 @@ Partial Public Class Search_Items
         ' SelectedIndex is -1 when nothing is selected, so the detail boxes keep their previous
         ' text until a row is picked.
         If lstItems.SelectedIndex >= 0 Then
-            txtDesc.Text = dsItems.Tables(0).Rows(lstItems.SelectedIndex)("Description")
-            txtRS.Text = dsItems.Tables(0).Rows(lstItems.SelectedIndex)("RS_Location")
-            txtFL.Text = dsItems.Tables(0).Rows(lstItems.SelectedIndex)("RG_Location")
-            txtEmerald.Text = dsItems.Tables(0).Rows(lstItems.SelectedIndex)("Em_Location")
+            Dim row As System.Data.DataRow = SelectedItemRow()
+            txtDesc.Text = row("Description")
+            txtRS.Text = row("RS_Location")
+            txtFL.Text = row("RG_Location")
+            txtEmerald.Text = row("Em_Location")
             ' Only the flag value "Y" counts as a hold item; any other value shows the
             ' not-a-hold-item text.
-            If dsItems.Tables(0).Rows(lstItems.SelectedIndex)("HoldItem") = "Y" Then
+            If row("HoldItem") = "Y" Then
                 lblHold.Text = "Pokemon can utilize this item in some way. (Hold Item)"
             Else
                 lblHold.Text = "Pokemon cannot utilize this item in any way. (Not a Hold Item)"
             End If
         End If
     End Sub
+
+    Private Function SelectedItemRow() As System.Data.DataRow
+        For Each row As System.Data.DataRow In dsItems.Tables(0).Rows
+            If row("Item").ToString() = lstItems.Text Then
+                Return row
+            End If
+        Next
+        Return Nothing
+    End Function
 End Class
