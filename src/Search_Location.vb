@@ -35,7 +35,7 @@ Public Class Search_Location
         ' the rows of the first table.
         If cboPokemon.SelectedIndex >= 0 Then txtLocation.Text = dsPokemon.Tables(0).Rows(cboPokemon.SelectedIndex).Item("Location")
 
-        Call LoadPictures()
+        If cboPokemon.SelectedIndex >= 0 Then Call LoadPictures()
     End Sub
 
     Private Sub txtPokemon_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPokemon.TextChanged
