@@ -63,6 +63,7 @@ Public Class Search_Trainers
     End Sub
 
     Private Sub lstName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstName.SelectedIndexChanged
+        If lstName.SelectedItem Is Nothing Then Exit Sub
         Dim Game As String
         If rbRS.Checked Then Game = "R/S" Else Game = "FR/LG"
         For i As Integer = 0 To dsTrainers.Tables(0).Rows.Count - 1
