@@ -613,7 +613,7 @@ Public Class Plan_Choose_Moves
                                                 ' Moves not found in the TM table are looked up as
                                                 ' HMs. Numbers below 10 get a leading zero, so 5
                                                 ' shows as "TM 05".
-                                                dv1.RowFilter = "Move = '" & move & "'"
+                                                dv1.RowFilter = "Move = '" & move.Replace("'", "''") & "'"
                                                 If (dv1.Count = 1) Then
                                                     tm = CType(dv1.Item(0)("Number"), Integer)
                                                     If (tm < 10) Then
@@ -623,7 +623,7 @@ Public Class Plan_Choose_Moves
                                                     End If
                                                 Else
                                                     dv2 = New DataView(dsHM.Tables(0))
-                                                    dv2.RowFilter = "Move = '" & move & "'"
+                                                    dv2.RowFilter = "Move = '" & move.Replace("'", "''") & "'"
                                                     hm = CType(dv2.Item(0)("Number"), Integer)
                                                     If (hm < 10) Then
                                                         dr(j) = "HM 0" & hm

@@ -78,7 +78,7 @@ Public Class Search_TMHM
 
                 ' Assumes the number matched a row; with no match, index 0 throws.
                 txtLocation.Text = dvLoad(0).Item("Location")
-                dvData.RowFilter = "Move = '" & dvLoad(0).Item("Move") & "'"
+                dvData.RowFilter = "Move = '" & CStr(dvLoad(0).Item("Move")).Replace("'", "''") & "'"
 
                 LoadListViewData(lvBasicData, dvData, "Move,Type,AP,Acc,PP,ContestType,Jam,Appeal")
 
@@ -92,7 +92,7 @@ Public Class Search_TMHM
                 lvBasicData.Items.Clear()
 
                 txtLocation.Text = dvLoad(0).Item("Location")
-                dvData.RowFilter = "Move = '" & dvLoad(0).Item("Move") & "'"
+                dvData.RowFilter = "Move = '" & CStr(dvLoad(0).Item("Move")).Replace("'", "''") & "'"
 
                 LoadListViewData(lvBasicData, dvData, "Move,Type,AP,Acc,PP,ContestType,Jam,Appeal")
 
