@@ -874,7 +874,7 @@ Public Class Plan_Choose_Moves
                             dt.Rows.Add(dr)
                         End If
                     Else
-                        If (Not RS = G) And RS > 0 Then
+                        If (Not RS = G Or RS = R) And RS > 0 Then
                             If (RS = E) Then
                                 If (RS < 10) Then
                                     dr = dt.NewRow
@@ -897,7 +897,7 @@ Public Class Plan_Choose_Moves
                                 End If
                             End If
                         End If
-                        If (Not RS = G) And R > 0 Then
+                        If (Not RS = G Or RS = R) And R > 0 Then
                             If (R < 10) Then
                                 dr = dt.NewRow
                                 dr(0) = "0" & R & " - " & dtLearned.Rows(i)("Move") & " (F/L)"
@@ -909,9 +909,9 @@ Public Class Plan_Choose_Moves
                             End If
                         End If
 
-                        ' An Emerald-only entry is made only when the R/S level is -1 and the
-                        ' Emerald level is positive.
-                        If (Not RS = E) And (E > 0 And RS = -1) Then
+                        ' An Emerald entry is made when the Emerald level is positive and the R/S
+                        ' level is -1, or the R/S and both FR/LG levels agree.
+                        If (Not RS = E) And (E > 0 And (RS = -1 Or RS = G And RS = R)) Then
                             If (E < 10) Then
                                 dr = dt.NewRow
                                 dr(0) = "0" & E & " - " & dtLearned.Rows(i)("Move") & " (Em)"
