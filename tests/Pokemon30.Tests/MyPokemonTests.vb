@@ -108,6 +108,7 @@ Public Class MyPokemonTests
                                  p.txtPokemon.Text = "Pikachu"
                                  p.txtPersonality.Text = "Timid"
                                  p.txtHoldItem.Text = "Light Ball"
+                                 p.txtMove1.Text = "Double-Edge"
                                  Dim slots As New List(Of Object), dialog As Plan_Save = Nothing
                                  WhenShown(Of Plan_Save)(Sub(s)
                                                              dialog = s
@@ -138,6 +139,7 @@ Public Class MyPokemonTests
                                  Dim row As DataRow = Saved("Save Sparky")
                                  Assert.Equal({"Pikachu", "Special Sweeper", "Female", "Static", "Timid", "Light Ball"}, {row("Pokemon"), row("Type"), row("Gender"), row("Ability"), row("Personality"), row("HoldItem")})
                                  Assert.Equal({11, 2, 50, 31, 252}, {CInt(row("Box")), CInt(row("Slot")), CInt(row("Level")), CInt(row("SpA")), CInt(row("EVSpA"))})
+                                 Assert.Equal("Double-Edge", row("Move1"))
                                  p.Close()
                              End Sub)
         Assert.Equal({"Please select an empty box!", "Save successful!"}, shown.ToArray)
@@ -171,6 +173,12 @@ Public Class MyPokemonTests
                                                 End Sub)
                 Assert.StartsWith("The following chains are for Bulbasaur with move(s): Petal Dance", found)
                 Assert.Contains("Oddish (Petal Dance - Lv.39) > Bulbasaur", found)
+                ' A parent that learns the move at another level in FR/LG shows both levels.
+                found = FindChain(Sub(c)
+                                      c.lstEgg.SelectedItem = "Belly Drum"
+                                      c.cmdEgg.PerformClick()
+                                  End Sub, "Charmander")
+                Assert.Contains("Snorlax (Belly Drum - Lv.15 (R/S/E), Belly Drum - Lv.13 (F/L)) > Charmander", found)
             End Sub)
     End Sub
 
@@ -256,13 +264,18 @@ Public Class MyPokemonTests
                                  Dim v = OpenChild(Of MyPokemon_View)(mainForm.miMyPokemon_View)
                                  Pick(v.lvData, "Track Pika")
                                  ' Golem gives 3 Def, 12 with both bonuses; only 6 fit under 510.
+                                 Dim boxes As String() = Nothing
                                  WhenShown(Of Plan_TrackEVs)(Sub(t)
                                                                  t.txtChooseName.Text = "Golem"
                                                                  t.cbBoth.Checked = True
                                                                  t.cmdAdd.PerformClick()
+                                                                 ' A stat over 255 is cut to 255, and the total follows the cut value.
+                                                                 t.txtEVDef.Text = "300"
+                                                                 boxes = {t.txtEVDef.Text, t.txtEVTotal.Text}
                                                                  t.cmdDone.PerformClick()
                                                              End Sub)
                                  v.cmdTrack.PerformClick()
+                                 Assert.Equal({"255", "759"}, boxes)
                                  Assert.Equal(6, CInt(Saved("Track Pika")("EVDef")))
                                  Pick(v.lvData, "Track Pika")
                                  WhenShown(Of Plan_SetIVs)(Sub(s)
@@ -279,7 +292,7 @@ Public Class MyPokemonTests
                                  Assert.Equal("Hidden Power - Fire", v.lvMoves.Items(0).Text)
                                  v.Close()
                              End Sub)
-        Assert.Equal({"You can no longer get any EVs because you have reached the max of 510!", "Update successful!"}, shown.ToArray)
+        Assert.Equal({"You can no longer get any EVs because you have reached the max of 510!", "Total EV points cannot exceed 510!", "No more than 255 EVs can be assigned to each stat!", "Total EV points cannot exceed 510!", "Update successful!"}, shown.ToArray)
     End Sub
 
     <Fact>
