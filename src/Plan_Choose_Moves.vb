@@ -613,7 +613,7 @@ Public Class Plan_Choose_Moves
                                                 ' Moves not found in the TM table are looked up as
                                                 ' HMs. Numbers below 10 get a leading zero, so 5
                                                 ' shows as "TM 05".
-                                                dv1.RowFilter = "Move = '" & move & "'"
+                                                dv1.RowFilter = "Move = '" & move.Replace("'", "''") & "'"
                                                 If (dv1.Count = 1) Then
                                                     tm = CType(dv1.Item(0)("Number"), Integer)
                                                     If (tm < 10) Then
@@ -623,7 +623,7 @@ Public Class Plan_Choose_Moves
                                                     End If
                                                 Else
                                                     dv2 = New DataView(dsHM.Tables(0))
-                                                    dv2.RowFilter = "Move = '" & move & "'"
+                                                    dv2.RowFilter = "Move = '" & move.Replace("'", "''") & "'"
                                                     hm = CType(dv2.Item(0)("Number"), Integer)
                                                     If (hm < 10) Then
                                                         dr(j) = "HM 0" & hm
@@ -874,7 +874,7 @@ Public Class Plan_Choose_Moves
                             dt.Rows.Add(dr)
                         End If
                     Else
-                        If (Not RS = G) And RS > 0 Then
+                        If (Not RS = G Or RS = R) And RS > 0 Then
                             If (RS = E) Then
                                 If (RS < 10) Then
                                     dr = dt.NewRow
@@ -897,7 +897,7 @@ Public Class Plan_Choose_Moves
                                 End If
                             End If
                         End If
-                        If (Not RS = G) And R > 0 Then
+                        If (Not RS = G Or RS = R) And R > 0 Then
                             If (R < 10) Then
                                 dr = dt.NewRow
                                 dr(0) = "0" & R & " - " & dtLearned.Rows(i)("Move") & " (F/L)"
@@ -909,9 +909,9 @@ Public Class Plan_Choose_Moves
                             End If
                         End If
 
-                        ' An Emerald-only entry is made only when the R/S level is -1 and the
-                        ' Emerald level is positive.
-                        If (Not RS = E) And (E > 0 And RS = -1) Then
+                        ' An Emerald entry is made when the Emerald level is positive and the R/S
+                        ' level is -1, or the R/S and both FR/LG levels agree.
+                        If (Not RS = E) And (E > 0 And (RS = -1 Or RS = G And RS = R)) Then
                             If (E < 10) Then
                                 dr = dt.NewRow
                                 dr(0) = "0" & E & " - " & dtLearned.Rows(i)("Move") & " (Em)"
