@@ -1,4 +1,4 @@
-''' <summary>The slips of issue 9, each seen through the form it gave a wrong result in.</summary>
+''' <summary>Slips in the jobs' rules, each seen through the form it gave a wrong result in.</summary>
 Public Class SlipTests
     <Fact>
     Public Sub ActivatingAnotherChildMakesItTheEditTarget()
