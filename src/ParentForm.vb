@@ -504,12 +504,12 @@ Public Class ParentForm
                 Dim responseStream As System.IO.Stream = request.GetResponse.GetResponseStream
                 Dim responseStreamReader As New System.IO.StreamReader(responseStream)
 
-                Dim blah As String = responseStreamReader.ReadToEnd
+                Dim versionText As String = responseStreamReader.ReadToEnd
                 responseStreamReader.Close()
                 responseStream.Close()
                 ' Any response whose text does not begin with this build's version text counts as
                 ' a newer release.
-                If Not blah.StartsWith(_Version.ToString(System.Globalization.CultureInfo.InvariantCulture)) Then MsgBox("A new update is available at http://www.dralaro.example/!", MsgBoxStyle.Exclamation)
+                If Not versionText.StartsWith(_Version.ToString(System.Globalization.CultureInfo.InvariantCulture)) Then MsgBox("A new update is available at http://www.dralaro.example/!", MsgBoxStyle.Exclamation)
 
             Catch ex As Exception
             End Try
