@@ -169,7 +169,7 @@ Partial Public Class Search_Parameters
             SetStrWeak(dsStrWeak.Tables(0).Rows(pokeType1).Item("Type"), strMult)
 
             'If Stong checked is in here or not strong.
-            Dim slick As Boolean = True
+            Dim inRange As Boolean = True
             For multiplier = 0 To strMult.Count - 1
                 key = strMult.GetKey(multiplier)
                 Dim amt As Integer = CType(strMult.Item(key), Integer)
@@ -183,10 +183,10 @@ Partial Public Class Search_Parameters
                 ' 0 fails.
                 If lstStrong.CheckedItems.Contains(key) AndAlso _
                     Not (amt <= minType And amt >= maxType) Then
-                    slick = False
+                    inRange = False
                 End If
             Next
-            If slick Then
+            If inRange Then
                 strTemp &= "(Type1 = '" & dsStrWeak.Tables(0).Rows(pokeType1).Item("Type") & "' AND Type2 = '') OR "
             End If
 
@@ -203,7 +203,7 @@ Partial Public Class Search_Parameters
                 SetStrWeak(dsStrWeak.Tables(0).Rows(pokeType2).Item("Type"), strMult)
 
                 'If Stong checked is in here or not strong.
-                slick = True
+                inRange = True
                 For multiplier = 0 To strMult.Count - 1
                     key = strMult.GetKey(multiplier)
                     Dim amt As Integer = CType(strMult.Item(key), Integer)
@@ -213,10 +213,10 @@ Partial Public Class Search_Parameters
 
                     If lstStrong.CheckedItems.Contains(key) AndAlso _
                         Not (amt <= minType And amt >= maxType) Then
-                        slick = False
+                        inRange = False
                     End If
                 Next
-                If slick Then
+                If inRange Then
                     strTemp &= "(Type1 = '" & dsStrWeak.Tables(0).Rows(pokeType1).Item("Type") _
                                     & "' AND Type2 = '" & dsStrWeak.Tables(0).Rows(pokeType2).Item("Type") & "') OR "
                 End If
