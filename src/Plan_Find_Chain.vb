@@ -280,32 +280,25 @@ Public Class Plan_Find_Chain
 
             i = 0
             Do While i < FinalChains.Count
-                Dim bob1 As Array = FinalChains(i).split(">")
-                Dim asd As New ArrayList
-                For n = 0 To bob1.Length - 1
-                    If Common.StringContains(bob1(n), "(", 0) = True Then
-                        asd.Add(bob1(n))
-                    End If
-                Next
                 j = i + 1
                 ' Drops any later chain whose names include every name in chain i, ignoring the
                 ' move text after "(". Shorter chains come first, so "A > B" removes "A > C > B"
                 ' and the shorter one stays.
                 Do While j < FinalChains.Count
-                    Dim bob2 As Array = FinalChains(i).split(">")
-                    Dim boc As Array = FinalChains(j).Split(">")
-                    Dim bobo1 As New ArrayList
-                    Dim bobo2 As New ArrayList
-                    For n = 0 To bob2.Length - 1
-                        bobo1.Add(bob2(n).Split("(")(0).Trim)
+                    Dim chainLinks As Array = FinalChains(i).split(">")
+                    Dim laterLinks As Array = FinalChains(j).Split(">")
+                    Dim chainNames As New ArrayList
+                    Dim laterNames As New ArrayList
+                    For n = 0 To chainLinks.Length - 1
+                        chainNames.Add(chainLinks(n).Split("(")(0).Trim)
                     Next
-                    For n = 0 To boc.Length - 1
-                        bobo2.Add(boc(n).Split("(")(0).Trim)
+                    For n = 0 To laterLinks.Length - 1
+                        laterNames.Add(laterLinks(n).Split("(")(0).Trim)
                     Next
 
                     Dim IsGood As Boolean = True
-                    For n = 0 To bobo1.Count - 1
-                        If bobo2.Contains(bobo1(n)) = False Then
+                    For n = 0 To chainNames.Count - 1
+                        If laterNames.Contains(chainNames(n)) = False Then
                             IsGood = False : Exit For
                         End If
                     Next
@@ -556,15 +549,15 @@ Public Class Plan_Find_Chain
         ' Walks backwards because RemoveAt shifts the entries after it.
         For i = list2.Count - 1 To 0 Step -1
             pokeList2.RowFilter = "Number = " & list2.GetKey(i) & " AND (" & selChange1 & ")"
-            Dim dum As New ArrayList
+            Dim distinctMoves As New ArrayList
             For n = 0 To pokeList2.Count - 1
-                If dum.Contains(pokeList2(n)("Move")) = False Then
-                    dum.Add(pokeList2(n)("Move"))
+                If distinctMoves.Contains(pokeList2(n)("Move")) = False Then
+                    distinctMoves.Add(pokeList2(n)("Move"))
                 End If
             Next
             ' A candidate survives only if it has a non-tutor row for every one of the original
             ' moves, not just the remaining ones.
-            If dum.Count <> _moves.Count Then
+            If distinctMoves.Count <> _moves.Count Then
                 list2.RemoveAt(i)
             End If
         Next
