@@ -119,21 +119,11 @@ Public Class MyPokemon_View
             Dim sel As New ListView.SelectedListViewItemCollection(lvData)
 
             'varibles that i use:
-            Dim intZeeHP, intZeeAtt, intZeeDef, intZeeSpA, intZeeSpD, intZeeSpeed As Int32
-            Dim intZeeBaseHP, intZeeBaseAtt, intZeeBaseDef, intZeeBaseSpA, intZeeBaseSpD, intZeeBaseSpeed As Int32
-
-            'get my ev's
-            intZeeHP = data(0)("EVHP")
-            intZeeAtt = data(0)("EVAtt")
-            intZeeDef = data(0)("EVDef")
-            intZeeSpA = data(0)("EVSpA")
-            intZeeSpD = data(0)("EVSpD")
-            intZeeSpeed = data(0)("EVSpeed")
+            Dim intStatHP, intStatAtt, intStatDef, intStatSpA, intStatSpD, intStatSpeed As Int32
 
             'get the base stats for the viewed pokemon
             Dim dv As New DataView 'get zee pokemon data
             Dim dsVPok As DataTable 'get the pokemon data
-            Dim intZeeLevel As Int32 'zee's level
             dv.Table = dsPokemon.Tables(0)
             ' Quotes are doubled so a name containing an apostrophe still forms a valid filter. If
             ' no row matches, dv(0) below throws, and the Try logs it.
@@ -145,16 +135,13 @@ Public Class MyPokemon_View
             'check to make sure zee personality is in the database
             If dsVPok.Rows.Count = 0 Then dsVPok = Database.SelectData("Select * From Personalities Where Personality = 'Serious'").Tables(0)
 
-            'zee level!
-            intZeeLevel = CType(data(0)("Level"), Int32)
-
-            'the viewed pokemon basic stats
-            intZeeBaseHP = GetHPStat(dv(0)("HP"), data(0)("HP"), data(0)("EVHP"), data(0)("Level"))
-            intZeeBaseAtt = GetNonHPStat(dv(0)("Att"), data(0)("Att"), data(0)("EVAtt"), data(0)("Level"), dsVPok.Rows(0)("Att"))
-            intZeeBaseDef = GetNonHPStat(dv(0)("Def"), data(0)("Def"), data(0)("EVDef"), data(0)("Level"), dsVPok.Rows(0)("Def"))
-            intZeeBaseSpA = GetNonHPStat(dv(0)("SpA"), data(0)("SpA"), data(0)("EVSpA"), data(0)("Level"), dsVPok.Rows(0)("SpA"))
-            intZeeBaseSpD = GetNonHPStat(dv(0)("SpD"), data(0)("SpD"), data(0)("EVSpD"), data(0)("Level"), dsVPok.Rows(0)("SpD"))
-            intZeeBaseSpeed = GetNonHPStat(dv(0)("Speed"), data(0)("Speed"), data(0)("EVSpeed"), data(0)("Level"), dsVPok.Rows(0)("Speed"))
+            'the viewed pokemon's stats
+            intStatHP = GetHPStat(dv(0)("HP"), data(0)("HP"), data(0)("EVHP"), data(0)("Level"))
+            intStatAtt = GetNonHPStat(dv(0)("Att"), data(0)("Att"), data(0)("EVAtt"), data(0)("Level"), dsVPok.Rows(0)("Att"))
+            intStatDef = GetNonHPStat(dv(0)("Def"), data(0)("Def"), data(0)("EVDef"), data(0)("Level"), dsVPok.Rows(0)("Def"))
+            intStatSpA = GetNonHPStat(dv(0)("SpA"), data(0)("SpA"), data(0)("EVSpA"), data(0)("Level"), dsVPok.Rows(0)("SpA"))
+            intStatSpD = GetNonHPStat(dv(0)("SpD"), data(0)("SpD"), data(0)("EVSpD"), data(0)("Level"), dsVPok.Rows(0)("SpD"))
+            intStatSpeed = GetNonHPStat(dv(0)("Speed"), data(0)("Speed"), data(0)("EVSpeed"), data(0)("Level"), dsVPok.Rows(0)("Speed"))
 
             'add the stats to the listview
             lvStats.Items.Clear()
@@ -171,14 +158,14 @@ Public Class MyPokemon_View
 
             'create a row
             Dim dr As DataRow = dtStats.NewRow()
-            dr("HP") = intZeeBaseHP
-            dr("Att") = intZeeBaseAtt
-            dr("Def") = intZeeBaseDef
-            dr("Sp A") = intZeeBaseSpA
-            dr("Sp D") = intZeeBaseSpD
-            dr("Spd") = intZeeBaseSpeed
+            dr("HP") = intStatHP
+            dr("Att") = intStatAtt
+            dr("Def") = intStatDef
+            dr("Sp A") = intStatSpA
+            dr("Sp D") = intStatSpD
+            dr("Spd") = intStatSpeed
             ' Total is the plain sum of the six computed stats, e.g. 100+80+70+60+70+90 = 470.
-            dr("Total") = intZeeBaseHP + intZeeBaseAtt + intZeeBaseDef + intZeeBaseSpA + intZeeBaseSpD + intZeeBaseSpeed
+            dr("Total") = intStatHP + intStatAtt + intStatDef + intStatSpA + intStatSpD + intStatSpeed
 
             'add the row
             dtStats.Rows.Add(dr)
