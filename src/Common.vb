@@ -399,6 +399,27 @@ Module Common
         End Try
     End Function
 
+    ''' <summary>
+    ''' Shows a berry route's pictures, Pics/Berries/rt[route].png and rt[route]-map.png, and
+    ''' disposes the ones they replace. If either fails to load, both boxes keep their pictures
+    ''' and the error is thrown.
+    ''' </summary>
+    Public Sub ShowRoutePictures(ByVal route As String, ByVal picLoc As PictureBox, ByVal picMap As PictureBox)
+        Dim imgLoc As Image = New Bitmap("Pics/Berries/rt" & route & ".png")
+        Dim imgMap As Image
+        Try
+            imgMap = New Bitmap("Pics/Berries/rt" & route & "-map.png")
+        Catch
+            imgLoc.Dispose()
+            Throw
+        End Try
+        Dim oldLoc As Image = picLoc.Image, oldMap As Image = picMap.Image
+        picLoc.Image = imgLoc
+        picMap.Image = imgMap
+        If oldLoc IsNot Nothing Then oldLoc.Dispose()
+        If oldMap IsNot Nothing AndAlso oldMap IsNot oldLoc Then oldMap.Dispose()
+    End Sub
+
     Public Sub GetPicMode(ByRef mode As String)
         ' This cycles RS, RSShiny, FRLG, FRLGShiny and back to RS. Any other value is left as it
         ' is.

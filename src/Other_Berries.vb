@@ -224,21 +224,7 @@ Public Class Other_Berries
             ' previous pictures stay.
             r = r.Replace("-", "_")
             Try
-                Dim MyImg1 As System.Drawing.Image = New System.Drawing.Bitmap("Pics/Berries/rt" & r & ".png")
-                Dim MyImg2 As System.Drawing.Image
-                Try
-                    MyImg2 = New System.Drawing.Bitmap("Pics/Berries/rt" & r & "-map.png")
-                Catch
-                    MyImg1.Dispose()
-                    Throw
-                End Try
-
-                Dim OldImg1 As System.Drawing.Image = picLoc.Image
-                Dim OldImg2 As System.Drawing.Image = picMap.Image
-                picLoc.Image = MyImg1
-                picMap.Image = MyImg2
-                If OldImg1 IsNot Nothing Then OldImg1.Dispose()
-                If OldImg2 IsNot Nothing AndAlso OldImg2 IsNot OldImg1 Then OldImg2.Dispose()
+                ShowRoutePictures(r, picLoc, picMap)
             Catch ex As Exception
             End Try
         End If
@@ -269,8 +255,9 @@ Public Class Other_Berries
 
     ''' <summary>
     ''' "Now" rows, and "Finished" rows still growing, count down Time Left. Rows already watered
-    ''' ("- - -" in Time Left) count down When To Water instead. When a countdown runs out, the stage has changed, so every row is rebuilt.
-    ''' Exit For is needed because the items were just cleared.
+    ''' ("- - -" in Time Left) count down When To Water instead. When a countdown runs out, the
+    ''' stage has changed, so every row is rebuilt. Exit For is needed because the items were just
+    ''' cleared.
     ''' </summary>
     Private Sub tmrBerry_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrBerry.Tick
         Dim i As Integer, res As String, res2 As String

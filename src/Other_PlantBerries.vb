@@ -30,20 +30,7 @@ Public Class Other_PlantBerries
                 Try
                     ' If an image fails to load, it is ignored and the previous pictures stay
                     ' shown.
-                    Dim imgLoc As Image = New Bitmap("Pics/Berries/rt" & RouteName & ".png")
-                    Dim imgMap As Image
-                    Try
-                        imgMap = New Bitmap("Pics/Berries/rt" & RouteName & "-map.png")
-                    Catch
-                        imgLoc.Dispose()
-                        Throw
-                    End Try
-                    Dim oldLoc As Image = picLoc.Image
-                    Dim oldMap As Image = picMap.Image
-                    picLoc.Image = imgLoc
-                    picMap.Image = imgMap
-                    If oldLoc IsNot Nothing Then oldLoc.Dispose()
-                    If oldMap IsNot Nothing Then oldMap.Dispose()
+                    ShowRoutePictures(RouteName, picLoc, picMap)
                 Catch exx As Exception
                 End Try
 
