@@ -497,9 +497,10 @@ numEVHP.KeyPress, numEVSpA.KeyPress, numEVSpD.KeyPress, numHP.KeyPress, numSpA.K
                     End If
             End Select
 
-            If (cboAbility.Text = "Hustle" Or _
-            cboAbility.Text = "Huge Power" Or cboAbility.Text = "Pure Power") AndAlso CBool(isPhysical(_MoveType)) Then
+            If cboAbility.Text = "Hustle" AndAlso CBool(isPhysical(_MoveType)) Then
                 att = att * 1.5
+            ElseIf (cboAbility.Text = "Huge Power" Or cboAbility.Text = "Pure Power") AndAlso CBool(isPhysical(_MoveType)) Then
+                att = att * 2
             End If
 
             ' Intimidate halves Attack only when the defender's "Ability Active" box is checked.

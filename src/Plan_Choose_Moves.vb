@@ -752,10 +752,10 @@ Public Class Plan_Choose_Moves
         Try
             'First the Learned Moves
             For i = 0 To _learned.Count - 1
-                ' Every formatted learned entry that Common.StringContains matches is re-added, so
-                ' all version entries of the move come back. The other lists get the bare name
+                ' Every formatted learned entry whose name is the move is re-added, so all
+                ' version entries of the move come back. The other lists get the bare name
                 ' only if it was loaded for them, and the sorted listboxes place it back in order.
-                If (Common.StringContains(_learned(i), move, 0)) Then
+                If (Common.StringContains(_learned(i) & " (", " - " & move & " (", 0)) Then
                     lstLearned.Items.Add(_learned(i))
                 End If
             Next i
@@ -798,8 +798,10 @@ Public Class Plan_Choose_Moves
             End If
 
             'Remove All the Instances of the Learned Move
+            ' The name is matched whole, between " - " and " (" (put after an entry with no
+            ' version suffix), so taking Thunder leaves Thunder Wave and Thunderbolt listed.
             For i = lstLearned.Items.Count - 1 To 0 Step -1
-                If (Common.StringContains(lstLearned.Items(i), move, 0)) Then
+                If (Common.StringContains(lstLearned.Items(i) & " (", " - " & move & " (", 0)) Then
                     lstLearned.Items.RemoveAt(i)
                 End If
             Next i

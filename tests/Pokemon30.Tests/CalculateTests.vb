@@ -122,6 +122,16 @@ Public Class CalculateTests
                 f.cmdCalculate.PerformClick()
                 Assert.Equal(maxed, Cells(f.lvCalc))
                 f.Close()
+                ' Huge Power gives what the Att Stage's +2 gives.
+                f = OpenDamage("56", "Body Slam", "203")
+                f.cboAttStage.SelectedItem = "2"
+                f.cmdCalculate.PerformClick()
+                Dim doubled = Cells(f.lvCalc)
+                f.cboAttStage.SelectedItem = "0"
+                f.cboAbility.SelectedItem = "Huge Power"
+                f.cmdCalculate.PerformClick()
+                Assert.Equal(doubled, Cells(f.lvCalc))
+                f.Close()
             End Sub)
     End Sub
 

@@ -30,6 +30,7 @@ Public Class MyPokemonTests
         Run(Sub()
                 Dim p = OpenChild(Of MyPokemon_Plan)(mainForm.miMyPokemon_Plan)
                 p.txtPokemon.Text = "Pikachu"
+                Dim taken As New List(Of String), returned As New List(Of String)
                 Assert.Equal("Electric", p.lvBasicData.Items(0).SubItems(3).Text)
                 Assert.Equal("35", p.lvStats.Items(0).SubItems(1).Text)
                 WhenShown(Of Plan_Choose_Moves)(Sub(c)
@@ -43,10 +44,18 @@ Public Class MyPokemonTests
                                                     c.cmdEgg.PerformClick()
                                                     c.lstLearned.SelectedItem = "26 - Thunderbolt"
                                                     c.cmdLearned.PerformClick()
+                                                    c.lstLearned.SelectedItem = "41 - Thunder"
+                                                    c.cmdLearned.PerformClick()
+                                                    taken.AddRange(c.lstLearned.Items.Cast(Of String))
+                                                    c.cmdmove4.PerformClick()
+                                                    returned.AddRange(c.lstLearned.Items.Cast(Of String))
                                                     c.cmdOK.PerformClick()
                                                 End Sub)
                 p.cmdChoose.PerformClick()
                 Assert.Equal({"Hidden Power - Ice", "Thunderbolt", "Wish*", ""}, Moves(p))
+                ' Taking Thunder leaves Thunder Wave, and putting it back brings back Thunder alone.
+                Assert.Contains("08 - Thunder Wave", taken)
+                Assert.Equal(taken.Count + 1, returned.Count)
                 ' Only egg moves, TMs and Hidden Power can be checked for a chain.
                 Assert.Equal({True, False, True, False}, {p.cbMove1.Enabled, p.cbMove2.Enabled, p.cbMove3.Enabled, p.cbMove4.Enabled})
                 p.Close()
