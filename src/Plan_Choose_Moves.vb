@@ -798,8 +798,9 @@ Public Class Plan_Choose_Moves
             End If
 
             'Remove All the Instances of the Learned Move
-            ' The name is matched whole, between " - " and " (" (put after an entry with no
-            ' version suffix), so taking Thunder leaves Thunder Wave and Thunderbolt listed.
+            ' The name is matched whole, between " - " and " (". Each entry gets a " (" at its
+            ' end, so one with no version suffix matches too, and taking Thunder leaves Thunder
+            ' Wave and Thunderbolt listed.
             For i = lstLearned.Items.Count - 1 To 0 Step -1
                 If (Common.StringContains(lstLearned.Items(i) & " (", " - " & move & " (", 0)) Then
                     lstLearned.Items.RemoveAt(i)
